@@ -32,8 +32,8 @@ Public Class Form1
     Dim OldYear As String = MyDate.Year.ToString
     Dim OldMonth As String = MyDate.Month.ToString
     Dim TDate As Date = Date.Now
-    Dim TYear As String = TDate.Year.ToString
-    Dim TMonth As String = TDate.Month.ToString
+    Public TYear As String = TDate.Year.ToString
+    Public TMonth As String = TDate.Month.ToString
     Dim i1 As Integer
     Dim ListData() As String
     Dim MonthFile As String = "Data\" + MyDate.ToString("yyyy-MM") + ".csv"
@@ -90,7 +90,8 @@ Public Class Form1
                         ki = Zandaka
                     Else
                         DataGridView1.Rows.Add("", "", "前月繰越", "", "+", ki, "")
-                        DataGridView1.Sort(日, System.ComponentModel.ListSortDirection.Ascending)
+                        ListSu = ListSu + 1
+                        DataGridView1.Sort(New HiJun)
                         Keisan()
                         Hozon()
                         ki = Zandaka
@@ -323,7 +324,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         ' The 日 column holds text, so sorting is by string. Days are padded to two characters with
         ' a leading space so " 9" sorts before "10". The 前月繰越 row has an empty day and so stays at
         ' row 0.
-        DataGridView1.Sort(日, System.ComponentModel.ListSortDirection.Ascending)
+        DataGridView1.Sort(New HiJun)
         ListSu = ListSu + 1
         TextBox3.Text = ""
         TextBox5.Text = ""
@@ -384,7 +385,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         DataGridView1.Item(4, i1).Value = Zokusei.Trim
         DataGridView1.Item(5, i1).Value = Gakusu
         DataGridView1.Item(6, i1).Value = CStr(TextBox7.Text).Trim
-        DataGridView1.Sort(日, System.ComponentModel.ListSortDirection.Ascending)
+        DataGridView1.Sort(New HiJun)
         TextBox3.Text = ""
         TextBox5.Text = ""
         TextBox6.Text = ""
@@ -684,7 +685,8 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
                         ki = Zandaka
                     Else
                         DataGridView1.Rows.Add("", "", "前月繰越", "", "+", ki, "")
-                        DataGridView1.Sort(日, System.ComponentModel.ListSortDirection.Ascending)
+                        ListSu = ListSu + 1
+                        DataGridView1.Sort(New HiJun)
                         Keisan()
                         Hozon()
                         ki = Zandaka
@@ -973,7 +975,8 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
                         ki = Zandaka
                     Else
                         DataGridView1.Rows.Add("", "", "前月繰越", "", "+", ki, "")
-                        DataGridView1.Sort(日, System.ComponentModel.ListSortDirection.Ascending)
+                        ListSu = ListSu + 1
+                        DataGridView1.Sort(New HiJun)
                         Keisan()
                         Hozon()
                         ki = Zandaka
@@ -1204,5 +1207,16 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
     Private Sub TextBox3_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox3.MouseClick
         MessageBox.Show("費目選択欄の項目をクリック" & vbCr & "して、入力して下さい。", "  ", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
+
+    ''' <summary>
+    ''' Orders grid rows by the text of their 日 cell, ordinal, so the 前月繰越 row with its empty
+    ''' day comes first.
+    ''' </summary>
+    Private Class HiJun
+        Implements IComparer
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Return String.CompareOrdinal(x.Cells(0).Value, y.Cells(0).Value)
+        End Function
+    End Class
 
 End Class
