@@ -1,14 +1,6 @@
 ' Form1 から開く画面：設定（Form2）、月別集計（Form3）、検索（Form5）
 Public Class DialogTests
-    Implements IDisposable
-
-    Public Sub New()
-        NewFolder()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits FormTest
 
     ' 今年の、今月とは別の月（今月との差）
     Private ReadOnly Other As Integer = If(Now.Month = 1, 11, 1 - Now.Month)

@@ -1,14 +1,6 @@
 ' 小遣い帳の画面（Form1）の仕事：起動、選択、追加・修正・削除、カレンダー、終了、電卓、入力の案内
 Public Class Form1Tests
-    Implements IDisposable
-
-    Public Sub New()
-        NewFolder()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-    End Sub
+    Inherits FormTest
 
     ' 曜日入りの一行（日は Form1 と同じく２桁右寄せ）
     Private Function Gyo(ByVal Day As Integer, ByVal Rest As String) As String

@@ -99,9 +99,23 @@ Friend Module Ui
         Raise(Grid, "OnCellClick", New DataGridViewCellEventArgs(0, Row))
     End Sub
 
-    ' カレンダーの日付（Tag あり）や ◀ ▶ のラベル
+    ' カレンダーの日付や ◀ ▶ のラベル
     Function Calendar(ByVal f As Form1, ByVal Text As String) As Label
-        Return f.Controls.OfType(Of Label).First(Function(l) l.Text = Text AndAlso (l.Tag IsNot Nothing Or Text.Length = 1 And Not Char.IsDigit(Text)))
+        Return f.Controls.OfType(Of Label).First(Function(l) l.Text = Text)
     End Function
 
 End Module
+
+' 各テストは新しい作業フォルダで始め、開いたフォームを閉じて終わる
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected Sub New()
+        NewFolder()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+End Class
