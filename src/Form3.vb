@@ -2,20 +2,18 @@ Public Class Form3
 
     'ローディング　表示年の各月のデータファイルを集計
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        My.Computer.FileSystem.CurrentDirectory = Form1.dir1
         Dim SyunyuKei As Double = 0
         Dim ShishutuKei As Double = 0
         Label1.Text = Form1.TYear + "年"
         ListBox1.ItemHeight = ListBox1.Font.Height
         ListBox1.Items.Clear()
         For m = 1 To 12
-            Dim MonthFile As String = "Data\" + New Date(CInt(Form1.TYear), m, 1).ToString("yyyy-MM") + ".csv"
-            If My.Computer.FileSystem.FileExists(MonthFile) Then
+            Dim Rows As String()() = MonthRows(m)
+            If Rows IsNot Nothing Then
                 Dim Kurikosi As Double = 0
                 Dim Syunyu As Double = 0
                 Dim Shishutu As Double = 0
-                For Each Gyo As String In File.ReadAllLines(MonthFile, System.Text.Encoding.Default)
-                    Dim ListData() As String = Gyo.Split(",")
+                For Each ListData As String() In Rows
                     If ListData(2) = "前月繰越" Then
                         Kurikosi = Kurikosi + CDbl(ListData(5))
                     ElseIf ListData(4) = "+" Then

@@ -16,14 +16,12 @@ Public Class Form5
             MessageBox.Show("費目を選ぶか" & vbCr & "語句を入れて下さい", "  ", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        My.Computer.FileSystem.CurrentDirectory = Form1.dir1
         DataGridView1.Rows.Clear()
         Dim Goukei As Integer = 0
         For m = 1 To 12
-            Dim MonthFile As String = "Data\" + New Date(CInt(Form1.TYear), m, 1).ToString("yyyy-MM") + ".csv"
-            If My.Computer.FileSystem.FileExists(MonthFile) Then
-                For Each Gyo As String In File.ReadAllLines(MonthFile, System.Text.Encoding.Default)
-                    Dim ListData() As String = Gyo.Split(",")
+            Dim Rows As String()() = MonthRows(m)
+            If Rows IsNot Nothing Then
+                For Each ListData As String() In Rows
                     If ListData(2) <> "前月繰越" And (ListData(2).Contains(Goku) Or ListData(3).Contains(Goku) Or ListData(6).Contains(Goku)) Then
                         DataGridView1.Rows.Add(m, ListData(0), ListData(1), ListData(2), ListData(3), CInt(ListData(5)), ListData(6))
                         Goukei = Goukei + CInt(ListData(5))
