@@ -81,7 +81,7 @@ Public Class Form1
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Dim ki As Integer = Zandaka
             Do
-                If My.Computer.FileSystem.FileExists(MonthFile) Then
+                If HozonF1 = 0 AndAlso My.Computer.FileSystem.FileExists(MonthFile) Then
                     Yomidasi()
                     If DataGridView1(2, 0).Value = "前月繰越" Then
                         DataGridView1.Item(5, 0).Value = ki
@@ -126,9 +126,10 @@ Public Class Form1
         Try
             Yomidasi()
             DataGridView1.CurrentCell = DataGridView1(0, ListSu)        'なくても動く（各所に類似の記述あり）
-        Catch ex As Exception   'Yomidasiでエラーの場合
-            ' The current month has no readable file. The previous month's closing balance becomes
-            ' this month's 前月繰越 when that file exists; otherwise the user types it in.
+        Catch ex As Exception When Not My.Computer.FileSystem.FileExists(MonthFile)  'Yomidasiでエラーの場合
+            ' The current month has no file (one that exists but cannot be read is left as it is).
+            ' The previous month's closing balance becomes this month's 前月繰越 when that file
+            ' exists; otherwise the user types it in.
             Dim d As Date = Date.Parse(TDate.AddMonths(-1).ToString)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             If My.Computer.FileSystem.FileExists(MonthFile) Then    '【１】前月にデータファイルあり
@@ -152,9 +153,8 @@ Public Class Form1
 Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "（後で修正も出来ます。）", "繰越額入力")
                 ' Empty input counts as a carry of zero.
                 If strCr = "" Then strCr = "0"
-                ' The string converts to its first Char, so only the first character is tested
-                ' here; CInt handles the rest.
-                If Char.IsDigit(strCr) = False Then
+                ' The whole input must be a whole number; a negative carry is allowed.
+                If Integer.TryParse(strCr, iCr) = False Then
                     MessageBox.Show("数字を入れて下さい。", "  ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     GoTo Re2
                 End If
@@ -420,7 +420,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         If TextBox3.Text.Trim = "前月繰越" Then
             Button1.Enabled = False
             Button2.Enabled = True
-            Button3.Enabled = True
+            Button3.Enabled = False
         End If
     End Sub
 
@@ -463,20 +463,21 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         Dim ListData(7) As String
         ' Encoding.Default is the system ANSI code page. Every reader of these files must use the
         ' same encoding, as Yomidasi and ShokiKa do.
-        Dim testline As StreamWriter = New StreamWriter(MonthFile, False, System.Text.Encoding.Default)
+        Dim testline As StreamWriter
         Try
+            testline = New StreamWriter(MonthFile, False, System.Text.Encoding.Default)
             ' Only the first ListSu rows are written, so ListSu must equal the number of data rows
             ' in the grid.
             For i = 0 To ListSu - 1
                 ListData(1) = DataGridView1(0, i).Value
                 ListData(2) = DataGridView1(1, i).Value
                 ListData(3) = DataGridView1(2, i).Value
-                ListData(4) = DataGridView1(3, i).Value
+                ListData(4) = Replace(DataGridView1(3, i).Value, ",", "，")
                 ListData(5) = DataGridView1(4, i).Value
                 ListData(6) = DataGridView1(5, i).Value
-                ListData(7) = DataGridView1(6, i).Value
-                ' Fields are joined without quoting. A comma inside a note or sub-item would
-                ' therefore split into extra columns when Yomidasi reads the line back.
+                ListData(7) = Replace(DataGridView1(6, i).Value, ",", "，")
+                ' Fields are joined without quoting, so a comma in a sub-item or note is written as
+                ' a full-width comma and the line keeps its seven columns.
                 testline.WriteLine(ListData(1) + "," + ListData(2) + "," + ListData(3) + "," + ListData(4) _
                                     + "," + ListData(5) + "," + ListData(6) + "," + ListData(7))
             Next
@@ -486,7 +487,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         Catch ex As Exception
             MessageBox.Show("ファイルが他のソフトで使用中で書き込めません。" & vbCr & "やり直して下さい。", "  ", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
-        testline.Close()
+        testline?.Close()
 
     End Sub
 
@@ -504,24 +505,24 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         ListBox10.Items.Clear()
         ListBox11.Items.Clear()
         Try
-            Dim testline As StreamReader = New StreamReader("Himoku.csv", System.Text.Encoding.Default)
-            HimokuSu = 0
-            Do Until testline.EndOfStream
-                HimokuSu = HimokuSu + 1
-                ' The arrays are 1-based and grow with 50 spare slots. Index 0 is never filled.
-                ReDim Preserve HimokuKomoku(HimokuSu + 50)
-                ReDim Preserve HimokuZokusei(HimokuSu + 50)
-                Dim stNewLine1 = testline.ReadLine()        '１行読み込んでListData1にセット
-                ListData = stNewLine1.Split(",")        'ListDataにカンマ区切りでセット
-                HimokuKomoku(HimokuSu) = ListData(0)
-                HimokuZokusei(HimokuSu) = ListData(1)
-                ListBox8.Items.Add(" " & HimokuKomoku(HimokuSu))
-            Loop
-            ' An empty Himoku.csv makes this line throw, which lands in the Catch below with the
-            ' lists left empty.
-            ListBox8.SelectedIndex = 0
-            TextBox3.Text = ListBox8.SelectedItem
-            testline.Close()
+            Using testline As StreamReader = New StreamReader("Himoku.csv", System.Text.Encoding.Default)
+                HimokuSu = 0
+                Do Until testline.EndOfStream
+                    HimokuSu = HimokuSu + 1
+                    ' The arrays are 1-based and grow with 50 spare slots. Index 0 is never filled.
+                    ReDim Preserve HimokuKomoku(HimokuSu + 50)
+                    ReDim Preserve HimokuZokusei(HimokuSu + 50)
+                    Dim stNewLine1 = testline.ReadLine()        '１行読み込んでListData1にセット
+                    ListData = stNewLine1.Split(",")        'ListDataにカンマ区切りでセット
+                    HimokuKomoku(HimokuSu) = ListData(0)
+                    HimokuZokusei(HimokuSu) = ListData(1)
+                    ListBox8.Items.Add(" " & HimokuKomoku(HimokuSu))
+                Loop
+                ' An empty Himoku.csv makes this line throw, which lands in the Catch below with the
+                ' lists left empty.
+                ListBox8.SelectedIndex = 0
+                TextBox3.Text = ListBox8.SelectedItem
+            End Using
         Catch
             ' When a file is missing, the arrays are still sized, so later loops over them do not
             ' fail on Nothing.
@@ -663,8 +664,10 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
             MonthFile = "Data\" + OldDate.ToString("yyyy-MM") + ".csv"
             ' Hozon clears HozonF1 on success before the loop starts. The Yomidasi calls below
             ' re-enter Keisan, and a cleared flag is what keeps that nested Keisan from starting
-            ' this chain again.
+            ' this chain again. After a failed save the flag stays set, and the grid keeps the
+            ' unsaved month for the user to try again.
             Hozon()
+            If HozonF1 = 1 Then Exit Sub
             Dim Aru As String = OldDate.AddMonths(1).ToString
             Dim d As Date = Date.Parse(Aru)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
@@ -717,18 +720,18 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
 
         ' A missing month file makes this constructor throw. Form1_Load relies on that exception
         ' to start a new month. The grid has already been cleared by then.
-        Dim testline As StreamReader = New StreamReader(MonthFile, System.Text.Encoding.Default)
-        ListSu = 0
-        Do Until testline.EndOfStream
-            ListSu = ListSu + 1
-            Data1 = testline.ReadLine()
-            ListData = Data1.Split(",")
-            ' Each line needs seven comma-separated fields, with an integer amount in the sixth; a
-            ' shorter line or a non-integer amount throws.
-            Dim ListData1 As Integer = Int32.Parse(ListData(5))
-            DataGridView1.Rows.Add(ListData(0), ListData(1), ListData(2), ListData(3), ListData(4), ListData1, ListData(6))
-        Loop
-        testline.Close()
+        Using testline As StreamReader = New StreamReader(MonthFile, System.Text.Encoding.Default)
+            ListSu = 0
+            Do Until testline.EndOfStream
+                ListSu = ListSu + 1
+                Data1 = testline.ReadLine()
+                ListData = Data1.Split(",")
+                ' Each line needs seven comma-separated fields, with an integer amount in the sixth; a
+                ' shorter line or a non-integer amount throws.
+                Dim ListData1 As Integer = Int32.Parse(ListData(5))
+                DataGridView1.Rows.Add(ListData(0), ListData(1), ListData(2), ListData(3), ListData(4), ListData1, ListData(6))
+            Loop
+        End Using
         Keisan()
     End Sub
 
@@ -966,7 +969,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Dim ki As Integer = Zandaka
             Do
-                If My.Computer.FileSystem.FileExists(MonthFile) Then
+                If HozonF1 = 0 AndAlso My.Computer.FileSystem.FileExists(MonthFile) Then
                     Yomidasi()
                     If DataGridView1(2, 0).Value = "前月繰越" Then
                         DataGridView1.Item(5, 0).Value = ki

@@ -16,11 +16,21 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FirstStartAsksForTheCarryUntilItIsANumber()
-        Dim Seen = Dialogs(Sub() Forms.Form1.Show(), Typing("x"), Ok, Typing("5000"))
-        Assert.Equal({"繰越額入力", "数字を入れて下さい。", "繰越額入力"}, Seen)
-        Assert.Equal({",,前月繰越,,+,5000,"}, Lines(0))
-        Assert.Equal("5,000円", Forms.Form1.TextBox13.Text)
-        Assert.Equal("5,000円", Forms.Form1.TextBox10.Text)
+        Dim Seen = Dialogs(Sub() Forms.Form1.Show(), Typing("x"), Ok, Typing("1x"), Ok, Typing("-500"))
+        Assert.Equal({"繰越額入力", "数字を入れて下さい。", "繰越額入力", "数字を入れて下さい。", "繰越額入力"}, Seen.Take(5))
+        Assert.StartsWith("繰越額がマイナスです", Seen(5))
+        Assert.Equal({",,前月繰越,,+,-500,"}, Lines(0))
+        Assert.Equal("-500円", Forms.Form1.TextBox13.Text)
+        Assert.Equal("-500円", Forms.Form1.TextBox10.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StartLeavesAMonthFileItCannotReadAsItIs()
+        Put(0, ",,前月繰越,,+,1000,", Gyo(3, "食費,,-,五百,"))
+        Dim Thrown = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Dialogs(Sub() Raise(Forms.Form1, "OnLoad", EventArgs.Empty)))
+        Assert.IsType(Of FormatException)(Thrown.InnerException)
+        Assert.Equal({",,前月繰越,,+,1000,", Gyo(3, "食費,,-,五百,")}, Lines(0))
+        File.OpenWrite(MonthFile(0)).Close()
     End Sub
 
     <Fact>
@@ -64,6 +74,8 @@ Public Class Form1Tests
         Enter(f, "17", 0, "500")
         f.Button1.PerformClick()
         Enter(f, "3", 0, "200")
+        f.TextBox5.Text = "パン,牛乳"
+        f.TextBox7.Text = "駅前,朝"
         f.Button1.PerformClick()
         Enter(f, "17", 2, "1000")
         f.Button1.PerformClick()
@@ -72,9 +84,36 @@ Public Class Form1Tests
         Dim Saved = Lines(0)
         Assert.Equal(4, Saved.Length)
         Assert.Equal(",,前月繰越,,+,10000,", Saved(0))
-        Assert.Equal(Gyo(3, "食費,,-,200,"), Saved(1))
+        Assert.Equal(Gyo(3, "食費,パン，牛乳,-,200,駅前，朝"), Saved(1))
         Assert.Equal({",,前月繰越,,+,10300,", " 5,月,食費,,-,100,"}, Lines(1))
         Assert.Equal({",,前月繰越,,+,10200,", " 1,水,食費,,-,50,"}, Lines(2))
+    End Sub
+
+    <Fact>
+    Public Sub AddingWhileTheMonthFileIsInUseSaysSoAndSavesLater()
+        Put(0, ",,前月繰越,,+,1000,")
+        Put(1, ",,前月繰越,,+,0,", " 5,月,食費,,-,100,")
+        Dim f = Open()
+        Enter(f, "17", 0, "300")
+        Using InUse As New FileStream(MonthFile(0), FileMode.Open, FileAccess.Read, FileShare.None)
+            Assert.StartsWith("ファイルが他のソフトで使用中", Dialogs(Sub() f.Button1.PerformClick()).Single())
+        End Using
+        Assert.Equal("700円", f.TextBox10.Text)
+        f.Close()
+        Assert.Equal({",,前月繰越,,+,1000,", Gyo(17, "食費,,-,300,")}, Lines(0))
+        Assert.Equal(",,前月繰越,,+,700,", Lines(1)(0))
+    End Sub
+
+    <Fact>
+    Public Sub MovingMonthsWhileTheMonthFileIsInUseWritesNoOtherMonth()
+        Put(0, ",,前月繰越,,+,1000,")
+        Put(1, ",,前月繰越,,+,0,", " 5,月,食費,,-,100,")
+        Dim f = Open()
+        f.HozonF1 = 1
+        Using InUse As New FileStream(MonthFile(0), FileMode.Open, FileAccess.Read, FileShare.None)
+            Assert.StartsWith("ファイルが他のソフトで使用中", Dialogs(Sub() Raise(Calendar(f, "◀"), "OnClick", EventArgs.Empty)).Single())
+        End Using
+        Assert.False(File.Exists(MonthFile(-1)))
     End Sub
 
     <Fact>
@@ -123,6 +162,9 @@ Public Class Form1Tests
         Dialogs(Sub() f.Button3.PerformClick(), Ok)
         Assert.Equal({",,前月繰越,,+,10000,", Gyo(17, "食費,夕食,-,700,")}, Lines(0))
         Assert.Equal({"700円", "9,300円"}, {f.TextBox8.Text, f.TextBox10.Text})
+        ClickRow(f.DataGridView1, 0)
+        Assert.Empty(Dialogs(Sub() f.Button3.PerformClick(), Ok))
+        Assert.Equal({",,前月繰越,,+,10000,", Gyo(17, "食費,夕食,-,700,")}, Lines(0))
     End Sub
 
     <Fact>
