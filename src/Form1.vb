@@ -592,7 +592,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
     End Sub
 
     'グリッドクリック時
-    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
+    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         i1 = DataGridView1.CurrentCell.RowIndex
         MoveText()
     End Sub
@@ -602,7 +602,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         Shishutu = 0
         Syunyu = 0
         Zandaka = 0
-        Dim i3 As Integer
+        Dim Kurikosi As Integer
         Dim i4 As Integer
         For i4 = 0 To ListSu - 1
             If DataGridView1.Item(4, i4).Value = "-" Then
@@ -645,8 +645,8 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         ' income 5,000 and expenses 3,000: Syunyu is 15,000, Zandaka 12,000, TextBox9 5,000.
         Syunyu = Syunyu - DataGridView1.Item(5, 0).Value
         TextBox9.Text = Syunyu.ToString("#,##0円")
-        i3 = DataGridView1.Item(5, 0).Value
-        TextBox13.Text = i3.ToString("#,##0円")
+        Kurikosi = DataGridView1.Item(5, 0).Value
+        TextBox13.Text = Kurikosi.ToString("#,##0円")
         If Zandaka < 0 Then
             TextBox10.ForeColor = Color.Red
         Else
@@ -826,24 +826,24 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
     Private Sub Nikkei()
         TextBox11.Clear()
         TextBox12.Clear()
-        Dim Zangaku As Integer = 0
+        Dim ShishutuGaku As Integer = 0
         Dim DTmp As String
-        '残額・収支表示
+        '選択日の支出を合計
         For i4 = 0 To ListSu - 1
             DTmp = DataGridView1.Item(0, i4).Value
             ' Only expense rows for the day in TextBox1 count; both day strings are trimmed
             ' because grid days are space-padded.
             If DTmp.Trim = TextBox1.Text.Trim And DataGridView1.Item(4, i4).Value = "-" Then
-                Zangaku = Zangaku + DataGridView1.Item(5, i4).Value
+                ShishutuGaku = ShishutuGaku + DataGridView1.Item(5, i4).Value
             End If
         Next
         ' Digits inside a custom date format are copied literally, so day 5 in March gives "3月5日".
         TextBox11.Text = TDate.ToString("M月" + TextBox1.Text.Trim + "日") + vbCrLf + _
                 "の支出"
-        TextBox12.Text = Zangaku.ToString("#,##0円")
+        TextBox12.Text = ShishutuGaku.ToString("#,##0円")
     End Sub
 
-    '集計ボタン
+    '検索ボタン
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If HozonF1 = 1 Then
             TYear = TDate.Year.ToString
