@@ -76,8 +76,7 @@ Public Class Form1
         If HozonF1 = 1 Then
             MonthFile = "Data\" + OldDate.ToString("yyyy-MM") + ".csv"
             Hozon()
-            Dim Aru As String = OldDate.AddMonths(1).ToString
-            Dim d As Date = Date.Parse(Aru)
+            Dim d As Date = OldDate.AddMonths(1)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Dim ki As Integer = Zandaka
             Do
@@ -97,8 +96,7 @@ Public Class Form1
                         ki = Zandaka
                     End If
                 End If
-                Aru = d.AddMonths(1).ToString
-                d = Date.Parse(Aru)
+                d = d.AddMonths(1)
                 MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Loop While My.Computer.FileSystem.FileExists(MonthFile)
         End If
@@ -130,7 +128,7 @@ Public Class Form1
             ' The current month has no file (one that exists but cannot be read is left as it is).
             ' The previous month's closing balance becomes this month's 前月繰越 when that file
             ' exists; otherwise the user types it in.
-            Dim d As Date = Date.Parse(TDate.AddMonths(-1).ToString)
+            Dim d As Date = TDate.AddMonths(-1)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             If My.Computer.FileSystem.FileExists(MonthFile) Then    '【１】前月にデータファイルあり
                 Yomidasi()
@@ -158,7 +156,6 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
                     MessageBox.Show("数字を入れて下さい。", "  ", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     GoTo Re2
                 End If
-                iCr = CInt(strCr)
                 If iCr < 0 Then MessageBox.Show("繰越額がマイナスです" & vbCr & "必要なら次の画面で訂正して下さい。 ", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 DataGridView1.Rows.Add("", "", "前月繰越", "", "+", iCr, "")
                 DataGridView1.Item(4, 0).Style.ForeColor = Color.Blue
@@ -210,7 +207,6 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
     '費目リスト選択時
     Private Sub ListBox8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox8.SelectedIndexChanged
         Try
-            Dim test As Integer = ListBox8.SelectedIndex
             TextBox3.Text = ListBox8.SelectedItem
         Catch ex As Exception
         End Try
@@ -274,7 +270,6 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
     '備考リスト選択時
     Private Sub ListBox10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox10.SelectedIndexChanged
         Try
-            Dim ListBoxNo As Integer = ListBox10.SelectedIndex
             TextBox7.Text = ListBox10.SelectedItem.trim
             TextBox3.Text = ListBox8.SelectedItem
         Catch ex As Exception
@@ -381,10 +376,10 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         DataGridView1.Item(0, i1).Value = TextBox1.Text.PadLeft(2, " "c)
         DataGridView1.Item(1, i1).Value = TextBox2.Text.Trim
         DataGridView1.Item(2, i1).Value = TextBox3.Text.Trim
-        DataGridView1.Item(3, i1).Value = CStr(TextBox5.Text).Trim
+        DataGridView1.Item(3, i1).Value = TextBox5.Text.Trim
         DataGridView1.Item(4, i1).Value = Zokusei.Trim
         DataGridView1.Item(5, i1).Value = Gakusu
-        DataGridView1.Item(6, i1).Value = CStr(TextBox7.Text).Trim
+        DataGridView1.Item(6, i1).Value = TextBox7.Text.Trim
         DataGridView1.Sort(New HiJun)
         TextBox3.Text = ""
         TextBox5.Text = ""
@@ -668,8 +663,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
             ' unsaved month for the user to try again.
             Hozon()
             If HozonF1 = 1 Then Exit Sub
-            Dim Aru As String = OldDate.AddMonths(1).ToString
-            Dim d As Date = Date.Parse(Aru)
+            Dim d As Date = OldDate.AddMonths(1)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             ' Zandaka is a class field that the nested Yomidasi/Keisan overwrites, so the balance
             ' to carry is copied into ki first. ki is an Integer, so a fractional balance would be
@@ -695,8 +689,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
                         ki = Zandaka
                     End If
                 End If
-                Aru = d.AddMonths(1).ToString
-                d = Date.Parse(Aru)
+                d = d.AddMonths(1)
                 MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Loop While My.Computer.FileSystem.FileExists(MonthFile)
             ' The chain leaves the grid on the last later month it touched, so the month for the
@@ -905,10 +898,10 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
             Else
                 ' Only the day changes. The year and month stay those shown on the calendar, so no
                 ' month file is saved or loaded here.
-                currentDay = CInt(DirectCast(sender, Label).Text)
+                currentDay = CInt(.Text)
                 lblDays(curPosCalendar).BorderStyle = BorderStyle.None
-                DirectCast(sender, Label).BorderStyle = BorderStyle.FixedSingle
-                curPosCalendar = CInt(DirectCast(sender, Label).Tag)
+                .BorderStyle = BorderStyle.FixedSingle
+                curPosCalendar = CInt(.Tag)
                 Dim d As New DateTime(currentYear, currentMonth, currentDay)
                 TDate = d
                 TextBox1.Text = TDate.Day.ToString.PadLeft(2, " "c)
@@ -964,8 +957,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         If HozonF1 = 1 Then
             MonthFile = "Data\" + OldDate.ToString("yyyy-MM") + ".csv"
             Hozon()
-            Dim Aru As String = OldDate.AddMonths(1).ToString
-            Dim d As Date = Date.Parse(Aru)
+            Dim d As Date = OldDate.AddMonths(1)
             MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Dim ki As Integer = Zandaka
             Do
@@ -985,8 +977,7 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
                         ki = Zandaka
                     End If
                 End If
-                Aru = d.AddMonths(1).ToString
-                d = Date.Parse(Aru)
+                d = d.AddMonths(1)
                 MonthFile = "Data\" + d.ToString("yyyy-MM") + ".csv"
             Loop While My.Computer.FileSystem.FileExists(MonthFile)
         End If
@@ -1048,8 +1039,6 @@ Re2:            strCr = InputBox("繰越額を入れて下さい。" & vbCr & "�
         Dim clr2 As Color = Color.White      '背景色
         Dim cX1 As Integer
         Dim cY1 As Integer
-        Dim ctrlwday As Label       '曜日
-        Dim ctrlmDay As Label       '日付
         Dim ctrlPrevMonth As Label
         Dim ctrlNextMonth As Label
         Dim wDayStr() = New String() {"日", "月", "火", "水", "木", "金", "土"}

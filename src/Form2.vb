@@ -48,7 +48,7 @@ Public Class Form2
 
     'セルの文字（空欄は ""）
     Private Function Atai(ByVal Gyo As DataGridViewRow, ByVal Retu As Integer) As String
-        Return CStr(Gyo.Cells(Retu).Value & "").Trim
+        Return (Gyo.Cells(Retu).Value & "").Trim
     End Function
 
     '読み戻せない値があればメッセージを出して False
