@@ -24,26 +24,24 @@ Public Class Form2
     'カンマ区切りのファイルをグリッドへ
     Private Sub Yomikomi(ByVal Grid As DataGridView, ByVal FileName As String)
         Grid.Rows.Clear()
-        Dim testline As StreamReader = New StreamReader(FileName, System.Text.Encoding.Default)
-        Do Until testline.EndOfStream
-            Grid.Rows.Add(testline.ReadLine().Split(","))
-        Loop
-        testline.Close()
+        For Each Gyo As String In File.ReadAllLines(FileName, System.Text.Encoding.Default)
+            Grid.Rows.Add(Gyo.Split(","))
+        Next
     End Sub
 
     'グリッドの各行をカンマ区切りでファイルへ（新規行は除く）
     Private Sub Kakikomi(ByVal Grid As DataGridView, ByVal FileName As String)
-        Dim testline As StreamWriter = New StreamWriter(FileName, False, System.Text.Encoding.Default)
-        For Each Gyo As DataGridViewRow In Grid.Rows
-            If Not Gyo.IsNewRow Then
-                Dim ListData(Grid.ColumnCount - 1) As String
-                For i = 0 To Grid.ColumnCount - 1
-                    ListData(i) = Atai(Gyo, i)
-                Next
-                testline.WriteLine(String.Join(",", ListData))
-            End If
-        Next
-        testline.Close()
+        Using testline As StreamWriter = New StreamWriter(FileName, False, System.Text.Encoding.Default)
+            For Each Gyo As DataGridViewRow In Grid.Rows
+                If Not Gyo.IsNewRow Then
+                    Dim ListData(Grid.ColumnCount - 1) As String
+                    For i = 0 To Grid.ColumnCount - 1
+                        ListData(i) = Atai(Gyo, i)
+                    Next
+                    testline.WriteLine(String.Join(",", ListData))
+                End If
+            Next
+        End Using
     End Sub
 
     'セルの文字（空欄は ""）
